@@ -1,0 +1,7 @@
+#Region " XLL Library generated code "
+Imports AddinExpress.XL
+Partial Public Class XLLModule
+    Inherits AddinExpress.MSO.ADXXLLModule
+
+End Class
+#End Region
