@@ -1,0 +1,7 @@
+namespace LicenseManager
+{
+    public interface ILogger
+    {
+        void Log(string msg);
+    }
+}
