@@ -8,7 +8,7 @@ Partial Public Class AddinModule
 #Region "ribbon control handlers"
 
 #Region "Ribbon Buttons"
-    Private Sub CorrelationButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean)
+    Private Sub CorrelationButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean) Handles CorrelationButton.OnClick
         If (CorrelationActive = True) Then
             OpenFunctionWizard("Correlation")
         Else
@@ -21,7 +21,7 @@ Partial Public Class AddinModule
 
 #Region "Ribbon Menus"
 #Region "Abbreviated Functions Menu"
-    Private Sub AbbrFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer)
+    Private Sub AbbrFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles AbbrFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("BW")
@@ -78,7 +78,7 @@ Partial Public Class AddinModule
     End Sub
 #End Region
 #Region "Full Function Names Menu"
-    Private Sub NameFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer)
+    Private Sub NameFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles NameFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("BARNWENZEL")
@@ -136,7 +136,7 @@ Partial Public Class AddinModule
 #End Region
 
 #Region "Function Codes Menu"
-    Private Sub CodeFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer)
+    Private Sub CodeFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles CodeFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("10000")
@@ -193,7 +193,7 @@ Partial Public Class AddinModule
         End Select
     End Sub
 
-    Private Sub IndAvgButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean)
+    Private Sub IndAvgButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean) Handles IndAvgButton.OnClick
         If (isLicensed = True) Then
             OpenFunctionWizard("INDAVG")
         Else
@@ -203,7 +203,7 @@ Partial Public Class AddinModule
 #End Region
 
 #Region "Help Menu"
-    Private Sub HelpFunctions_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer)
+    Private Sub HelpFunctions_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles HelpFunctions.OnAction
         Select Case selectedIndex
             Case 0
                 Dim helpFile As String = "Help.pdf"
@@ -236,13 +236,13 @@ Partial Public Class AddinModule
 
 #End Region
 
-    Private Sub ShowInactiveBox(mText As String)
+    Friend Sub ShowInactiveBox(mText As String)
         Dim mTitle As String = mText & " Function Inactive"
         Dim mMsg As String = mText & " function is inactive, pending forthcoming prepublication reviews"
         Dim result = MessageBox.Show(mMsg, mTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub OpenFunctionWizard(mText As String)
+    Friend Sub OpenFunctionWizard(mText As String)
 
         Dim rng As Excel.Range = Nothing
         Dim ebs As Excel.Dialogs = Nothing

@@ -75,7 +75,7 @@ Public Module CommonModule
         End If
     End Sub
     Public Sub CVBGetLicense()
-        Dim cvbClient As LicenseManager.LicenseClient = New LicenseManager.LicenseClient
+        Dim cvbClient As LicenseManager.LicenseClient = LicenseManager.LicenseClient.Initialize()
         Dim Resp As DialogResult
         Dim ProgStr As String
         Dim chkEmail As Boolean = False
@@ -111,13 +111,13 @@ Public Module CommonModule
                 chkEmail = False
             End If
             If chkEmail = True Then
-                CVBLicense = cvbClient.GetLicenseEx(uUserEmail)
+                CVBLicense = cvbClient.GetCertificate(uUserEmail)
                 ' A missing certificate is thrown so that the Catch block offers the manual
                 ' licence forms.
                 If CVBLicense Is Nothing Then
                     Throw New Exception("CVB license not valid")
                 End If
-                isLicensed = CVBLicense.IsValid(CertificateString)
+                isLicensed = CVBLicense.IsLicensed(CertificateString)
                 If isLicensed = True Then
                     CVBUserGracePeriod = CVBLicense.GracePeriod
                 Else
@@ -133,9 +133,9 @@ Public Module CommonModule
             ' Yes opens the licence form and No opens the certificate form, so a failure always
             ' ends in one dialog.
             If Resp = DialogResult.Yes Then
-                Call New frmEditLicense().ShowDialog()
+                Call New frmManager().ShowDialog()
             ElseIf Resp = DialogResult.No Then
-                Call New frmEditCertificate().ShowDialog()
+                Call New frmManual().ShowDialog()
             End If
         End Try
     End Sub
@@ -201,6 +201,20 @@ Public Module CommonModule
         ChkWriter.WriteLine(EmailAddress)
         ChkWriter.Close()
         UserDataSaved = True
+    End Sub
+    ''' <summary>
+    ''' The one email check of the licence forms: one @, a name before it and a dotted domain
+    ''' after it, with no spaces.
+    ''' </summary>
+    Public Function checkEmail(ByVal EmailAddress As String) As Boolean
+        Return Text.RegularExpressions.Regex.IsMatch(EmailAddress, "^[^@\s]+@[^@\s]+\.[^@\s]+$")
+    End Function
+    Public Sub CreateFile(ByVal FileName As String)
+        File.Create(FileName).Close()
+    End Sub
+    Public Sub showLicGUI()
+        Dim frm As New frmLicense
+        frm.ShowDialog()
     End Sub
 
 End Module

@@ -57,6 +57,86 @@ Partial Public Class XLLModule
 
         End Sub
 
+        ''' <summary>
+        ''' The factor loaders that CVBLoadFactors calls. Like LoadVarParms' values, the factors are in
+        ''' the hidden constant pool, so each loader fails, naming the tables it fills.
+        ''' </summary>
+        Public Shared Sub CVB_LDFFactors()
+            Throw New NotSupportedException("CVB_LDFFactors fills LDFPatterns from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_UnpaidDist()
+            Throw New NotSupportedException("CVB_UnpaidDist fills AccYrFactors, CalYrFactors, CalYrRunoffFactors and LRFactors from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_UnpaidProp()
+            Throw New NotSupportedException("CVB_UnpaidProp fills AccYrFactors, CalYrFactors, CalYrRunoffFactors and LRFactors from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_UnpaidFirstCalRptgLag()
+            Throw New NotSupportedException("CVB_UnpaidFirstCalRptgLag fills AccYrFactors, CalYrFactors, CalYrRunoffFactors and LRFactors from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_UnpaidEarn()
+            Throw New NotSupportedException("CVB_UnpaidEarn fills AccYrFactors, CalYrFactors, CalYrRunoffFactors and LRFactors from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrPrep()
+            Throw New NotSupportedException("CVB_CorrPrep fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCandidates()
+            Throw New NotSupportedException("CVB_CorrCandidates fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrPairsMin()
+            Throw New NotSupportedException("CVB_CorrPairsMin fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrPairsMax()
+            Throw New NotSupportedException("CVB_CorrPairsMax fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrPairs()
+            Throw New NotSupportedException("CVB_CorrPairs fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrPairsExact()
+            Throw New NotSupportedException("CVB_CorrPairsExact fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupM1()
+            Throw New NotSupportedException("CVB_CorrCleanupM1 fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupM2()
+            Throw New NotSupportedException("CVB_CorrCleanupM2 fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupM3()
+            Throw New NotSupportedException("CVB_CorrCleanupM3 fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupM4()
+            Throw New NotSupportedException("CVB_CorrCleanupM4 fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupM5()
+            Throw New NotSupportedException("CVB_CorrCleanupM5 fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_CorrCleanupAdd()
+            Throw New NotSupportedException("CVB_CorrCleanupAdd fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_ORM2k_Factors()
+            Throw New NotSupportedException("CVB_ORM2k_Factors fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
+        Public Shared Sub CVB_ORM2k_PmtPctInputs()
+            Throw New NotSupportedException("CVB_ORM2k_PmtPctInputs fills the Corr*Factors tables from the hidden constant pool.")
+        End Sub
+
         ' cvbIndAvg
         Public Shared Function cvbIndAvg(ByVal LOBCode As Object) As Object
 

@@ -31,7 +31,7 @@ Public Class frmManager
         ' The shared address is updated on every change, even when the text is not a valid email;
         ' the registry update after authentication uses this value.
         CVBUserEmailAddress = EmailTextBox.Text
-        If IsValidEmail(EmailTextBox.Text) Then
+        If CommonModule.checkEmail(EmailTextBox.Text) Then
             frmEmailFilled = True
         Else
             frmEmailFilled = False
@@ -45,7 +45,7 @@ Public Class frmManager
     End Sub
     Private Sub EmailTextBox_TextChanged(sender As Object, e As EventArgs) Handles EmailTextBox.TextChanged
         CVBUserEmailAddress = EmailTextBox.Text
-        If IsValidEmail(EmailTextBox.Text) Then
+        If CommonModule.checkEmail(EmailTextBox.Text) Then
             frmEmailFilled = True
         Else
             frmEmailFilled = False
@@ -64,9 +64,10 @@ Public Class frmManager
         NeedLicense = True
         ' The form is hidden before validation runs and stays hidden whether or not it succeeds.
         Me.Hide()
-        LicenseValidation()
+        CVBGetLicense()
         If isLicensed Then
-            ProcessLicense()
+            CVBIsLicensed()
+            CVBLoadFactors()
             ' The email is written to the registry only after validation reports the user as
             ' licensed.
             Utility.UpdateUserInRegistry(CVBUserEmailAddress)
