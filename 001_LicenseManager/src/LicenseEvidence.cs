@@ -32,7 +32,7 @@ namespace LicenseManager
         public static LicenseEvidence FromEmail(string emailAddress)
         {
             if (String.IsNullOrWhiteSpace(emailAddress))
-                throw new ArgumentException("Missing file name", "emailAddress");
+                throw new ArgumentException("Missing email address", "emailAddress");
             return new LicenseEvidence(null, emailAddress);
         }
     }
