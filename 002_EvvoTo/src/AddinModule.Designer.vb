@@ -206,13 +206,13 @@ Partial Public Class AddinModule
     Private Sub HelpFunctions_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles HelpFunctions.OnAction
         Select Case selectedIndex
             Case 0
-                Dim helpFile As String = "Help.pdf"
+                Dim helpFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.pdf")
                 Dim helpProcess As New Process()
                 helpProcess.StartInfo = New ProcessStartInfo(helpFile)
                 helpProcess.Start()
             Case 1
                 If (isLicensed = True) Then
-                    Dim guideFile As String = "Help.pdf"
+                    Dim guideFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.pdf")
                     Dim guideProcess As New Process()
                     guideProcess.StartInfo = New ProcessStartInfo(guideFile)
                     Dim started As Boolean = guideProcess.Start()
@@ -256,7 +256,7 @@ Partial Public Class AddinModule
                 eds = CType(ebs.Item(Excel.XlBuiltInDialog.xlDialogFunctionWizard), Excel.Dialog)
 
                 CommonModule.RibbonFunctionOpen = True
-                rng.Formula = "='" & mText & ")#"
+                rng.Formula = "=" & mText & "()"
                 CommonModule.RibbonFunctionOpen = False
 
                 lastActivationResult = eds.Show()
@@ -264,6 +264,7 @@ Partial Public Class AddinModule
                 Dim result = MessageBox.Show("Selection() is not a range. " & mText & " Function Wizard")
             End If
         Finally
+            CommonModule.RibbonFunctionOpen = False
             If (Not lastActivationResult) Then
                 rng.Formula = ""
             End If

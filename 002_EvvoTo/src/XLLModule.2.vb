@@ -55,7 +55,7 @@ Partial Public Class XLLModule
             End If
 
             Dim Percent As Integer
-            ' An omitted Excel argument gives 0, while Nothing gives 1.
+            ' An omitted percent code gives 0, while Nothing gives 1.
             If TypeOf LDFPercentCode Is System.Reflection.Missing Then
                 Percent = 0
             ElseIf LDFPercentCode Is Nothing Then
@@ -83,7 +83,7 @@ Partial Public Class XLLModule
 
             Dim LDFDataAcctyCode As Integer
             If TypeOf LDFDataCode Is System.Reflection.Missing Then
-                LDFDataAcctyCode = 0
+                LDFDataAcctyCode = 1
             ElseIf LDFDataCode Is Nothing Then
                 LDFDataAcctyCode = 1
             ElseIf TypeOf LDFDataCode Is Double Then

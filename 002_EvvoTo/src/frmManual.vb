@@ -9,7 +9,7 @@ Public Class frmManual
     Private Shared frmLicenseAccepted As Boolean = False
 
     Private Sub frmManual_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        SaveButton.Enabled = True
+        SaveButton.Enabled = CommonModule.checkEmail(EmailTextBox.Text)
         EmailTextBox.Enabled = True
         LicenseButton.Enabled = True
         ' The designer starts the checkbox checked, so acceptance starts true to match; no
@@ -58,7 +58,7 @@ Public Class frmManual
 
     Private Sub LicenseCheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles LicenseCheckBox.CheckedChanged
         If LicenseCheckBox.Checked Then
-            SaveButton.Enabled = True
+            SaveButton.Enabled = frmEmailFilled
             frmLicenseAccepted = True
         Else
             SaveButton.Enabled = False
@@ -69,7 +69,7 @@ Public Class frmManual
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
         Try
             Dim dlg As New SaveFileDialog
-            dlg.CheckFileExists = True
+            dlg.CheckFileExists = False
             dlg.Filter = "PDF Files (*.pdf)|*.pdf"
             dlg.CheckPathExists = True
             dlg.FileName = "CVB_User_Manual"

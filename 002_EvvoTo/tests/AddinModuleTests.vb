@@ -60,9 +60,9 @@ Public Class AddinModuleTests
         GetType(CommonModule).GetField(flag).SetValue(Nothing, True)
         Using box As New Answerer(DialogResult.OK)
             Assert.Throws(Of ArgumentException)(Sub() Use(addin, control, index)) ' Mono: FinalReleaseComObject
-            Assert.Equal($"MessageBoxForm|xlDialogFunctionWizard|='{name})#", Assert.Single(box.Seen))
+            Assert.Equal($"MessageBoxForm|xlDialogFunctionWizard|={name}()", Assert.Single(box.Seen))
         End Using
-        Assert.Equal($"='{name})#", cell.Formula)
+        Assert.Equal($"={name}()", cell.Formula)
     End Sub
 
     <Fact>
@@ -85,6 +85,19 @@ Public Class AddinModuleTests
             addin.CorrelationButton.Press()
             Assert.Equal("MessageBoxForm||Selection() is not a range. Correlation Function Wizard", Assert.Single(box.Seen))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Help_Pdf_IsFoundFromAnyFolder()
+        Dim addin = LoadAddin(New Excel.Range())
+        Dim folder = Directory.GetCurrentDirectory()
+        Directory.SetCurrentDirectory(Path.GetTempPath())
+        Try
+            Dim ex = TryCast(Record.Exception(Sub() addin.HelpFunctions.Pick(0)), ComponentModel.Win32Exception)
+            Assert.NotEqual(2, ex?.NativeErrorCode) ' 2: file not found (Mono, with no viewer, refuses the found file with 5)
+        Finally
+            Directory.SetCurrentDirectory(folder)
+        End Try
     End Sub
 
     <Theory>

@@ -66,6 +66,19 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub Manual_SavePdf_WritesTheManualToANewFile()
+        Dim target = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pdf")
+        Using frm As New frmManual(), box As New Answerer(DialogResult.Cancel) With {.FileName = target}
+            frm.Show()
+            frm.EmailTextBox.Text = "user@example.com"
+            frm.SaveButton.PerformClick()
+            Assert.Equal("MessageBoxForm||Click OK to return to Spreadsheet", box.Seen.Last())
+        End Using
+        Assert.Equal(My.Resources.CVB_User_Manual_r5, File.ReadAllBytes(target))
+        File.Delete(target)
+    End Sub
+
+    <Fact>
     Public Sub Manual_ViewLicense_OpensTheLicence()
         Using frm As New frmManual(), box As New Answerer(DialogResult.Cancel)
             frm.Show()

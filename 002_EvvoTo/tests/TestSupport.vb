@@ -4,12 +4,14 @@
 ''' <summary>
 ''' Answers the modal dialogs opened while it lives: a WinForms timer, which ticks inside the
 ''' modal loop, closes the top modal form with the next answer and records it as
-''' "Type|Caption|Message" (Mono's MessageBox keeps its message in msgbox_text).
+''' "Type|Caption|Message" (Mono's MessageBox keeps its message in msgbox_text). A file dialog is
+''' answered once by typing FileName and pressing its Open/Save button (Mono's FileDialog fields).
 ''' </summary>
 Friend NotInheritable Class Answerer
     Implements IDisposable
 
     Public ReadOnly Seen As New List(Of String)
+    Public FileName As String
     Private ReadOnly answers As DialogResult()
     Private WithEvents Ticker As New Timer With {.Interval = 150, .Enabled = True}
 
@@ -22,6 +24,14 @@ Friend NotInheritable Class Answerer
         If f Is Nothing Then Return
         Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f)
         Seen.Add(f.GetType().Name & "|" & f.Text & "|" & CStr(message))
+        Dim fileDialog = TryCast(f.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)?.GetValue(f), FileDialog)
+        If fileDialog IsNot Nothing AndAlso FileName IsNot Nothing Then
+            Dim field = Function(name As String) GetType(FileDialog).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(fileDialog)
+            DirectCast(field("fileNameComboBox"), ComboBox).Text = FileName
+            FileName = Nothing
+            f.BeginInvoke(New Action(AddressOf DirectCast(field("openSaveButton"), Button).PerformClick)) ' after this tick, so its boxes are answered
+            Return
+        End If
         f.DialogResult = answers(Math.Min(Seen.Count, answers.Length) - 1)
     End Sub
 
