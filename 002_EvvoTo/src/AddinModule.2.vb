@@ -1,5 +1,4 @@
 Imports System.ComponentModel
-Imports App.Singletons
 
 Partial Public Class AddinModule
     Inherits AddinExpress.MSO.ADXAddinModule
@@ -9,7 +8,7 @@ Partial Public Class AddinModule
         ' The container is created only on the first call while components is Nothing. Later calls
         ' return that same instance.
         If components Is Nothing Then
-            components = SingletonHolder109.Invoke()
+            components = New Container()
         End If
 
         Return components
@@ -21,7 +20,7 @@ Partial Public Class AddinModule
     <System.Runtime.InteropServices.ComRegisterFunctionAttribute()> _
     Public Shared Sub AddinRegister(ByVal t As Type)
         ' Called during COM registration with the type being registered.
-        DefaultHolder094.Invoke(t)
+        AddinExpress.MSO.ADXAddinModule.ADXRegister(t)
     End Sub
 
     '''<summary>
@@ -30,7 +29,7 @@ Partial Public Class AddinModule
     <System.Runtime.InteropServices.ComUnregisterFunctionAttribute()> _
     Public Shared Sub AddinUnregister(ByVal t As Type)
         ' Called during COM unregistration with the same type argument as registration.
-        HolderA134.Invoke(t)
+        AddinExpress.MSO.ADXAddinModule.ADXUnregister(t)
     End Sub
 
     '''<summary>
@@ -39,7 +38,7 @@ Partial Public Class AddinModule
     ''' when the Add-In is unloaded
     '''</summary>
     Public Overrides Sub UninstallControls()
-        DefaultHolder031.Invoke(Me)
+        MyBase.UninstallControls()
     End Sub
 
     Public Shadows Shared ReadOnly Property CurrentInstance() As AddinModule
@@ -53,28 +52,26 @@ Partial Public Class AddinModule
 
     Public ReadOnly Property ExcelApp() As Excel._Application
         Get
-            ' HolderA104 runs on every read; the result is not cached. CType throws if the
-            ' returned object is not an Excel._Application.
-            Dim app As Excel._Application = CType(HolderA104.Invoke(Me), Excel._Application)
-    
-            Return app
+            ' HostApplication is read on every call; the result is not cached. CType throws if
+            ' the host is not an Excel._Application.
+            Return CType(HostApplication, Excel._Application)
         End Get
     End Property
 
         
     ''' <summary>
     ''' The pressed argument is ignored; the LDFPatternActive flag alone picks the branch. When it
-    ''' is set, only DefaultHolder1402 runs and HolderA143 is skipped, so a click never triggers
+    ''' is set, only OpenFunctionWizard runs and ShowInactiveBox is skipped, so a click never triggers
     ''' both calls.
     ''' </summary>
     Private Sub LDFPatternsButton_OnClick(ByVal sender As Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles LDFPatternsButton.OnClick
         If LDFPatternActive Then
             ' Both branches pass the same string key, so the two calls refer to one pane. Changing
             ' one key without the other splits them.
-            DefaultHolder1402.Invoke(Me, StringPool.ReadString(14476))
+            OpenFunctionWizard(StringPool.ReadString(14476))
             Exit Sub
         End If
-        HolderA143.Invoke(Me, StringPool.ReadString(14476))
+        ShowInactiveBox(StringPool.ReadString(14476))
     End Sub
 
     ''' <summary>
@@ -83,10 +80,10 @@ Partial Public Class AddinModule
     ''' </summary>
     Private Sub UnpaidButton_OnClick(ByVal sender As Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles UnpaidButton.OnClick
         If UnpaidActive Then
-            DefaultHolder1402.Invoke(Me, StringPool.ReadString(14505))
+            OpenFunctionWizard(StringPool.ReadString(14505))
             Exit Sub
         End If
-        HolderA143.Invoke(Me, StringPool.ReadString(14505))
+        ShowInactiveBox(StringPool.ReadString(14505))
 
     End Sub
 

@@ -236,13 +236,13 @@ Partial Public Class AddinModule
 
 #End Region
 
-    Friend Sub ShowInactiveBox(mText As String)
+    Private Sub ShowInactiveBox(mText As String)
         Dim mTitle As String = mText & " Function Inactive"
         Dim mMsg As String = mText & " function is inactive, pending forthcoming prepublication reviews"
         Dim result = MessageBox.Show(mMsg, mTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Friend Sub OpenFunctionWizard(mText As String)
+    Private Sub OpenFunctionWizard(mText As String)
 
         Dim rng As Excel.Range = Nothing
         Dim ebs As Excel.Dialogs = Nothing

@@ -1,7 +1,6 @@
 Imports System.Reflection
 Imports System.Runtime.InteropServices
 Imports AddinExpress.MSO
-Imports App.Singletons
 
 Partial Public Class XLLModule
 	Inherits ADXXLLModule
@@ -20,38 +19,38 @@ Partial Public Class XLLModule
 			Dim Corr(,) As Object
 			Dim LOB1 As Short
 			Dim LOB2 As Short
-			Dim LOBMap As Short() = ShortArrayFactory.Create(CodeConstants.ReadInt32(2992))
+			Dim LOBMap As Short() = New Short(CodeConstants.ReadInt32(2992)) {}
 			If TypeOf LOBCodes Is Missing Then
-				If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+				If Not ThisAddIn.IsAppLinked Then
 					CorrTemp = CType(CodeConstants.ReadInt32(2996), VariantType)
 				Else
 					CorrTemp = CType(CodeConstants.ReadInt32(3000), ADXExcelError)
 				End If
 			Else
 				If TypeOf LOBCodes Is Object(,) Then
-					Dim BoundArgs1 As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3004))
+					Dim BoundArgs1 As Object() = New Object(CodeConstants.ReadInt32(3004)) {}
 					BoundArgs1(CodeConstants.ReadInt32(3008)) = CodeConstants.ReadInt32(3012)
 					' Two bounds of LOBCodes are read through a late-bound call, one with each
 					' of BoundArgs1 and BoundArgs2. Only the comparisons below decide what
 					' happens next: an input matching both fixed values is rejected, one
 					' exceeding both is rejected, and only shapes where one bound equals its
 					' fixed value while the other exceeds it are mapped.
-					Dim LOBBound1 As Short = DefaultHolder29.Invoke(DefaultHolder115.Invoke(LOBCodes, Nothing, StringPool.ReadString(102603), BoundArgs1, Nothing, Nothing, SingletonHolder136.Flags))
-					Dim BoundArgs2 As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3016))
+					Dim LOBBound1 As Short = CShort(CompilerServices.NewLateBinding.LateGet(LOBCodes, Nothing, StringPool.ReadString(102603), BoundArgs1, Nothing, Nothing, Nothing))
+					Dim BoundArgs2 As Object() = New Object(CodeConstants.ReadInt32(3016)) {}
 					BoundArgs2(CodeConstants.ReadInt32(3020)) = CodeConstants.ReadInt32(3024)
-					Dim LOBBound2 As Short = DefaultHolder29.Invoke(DefaultHolder115.Invoke(LOBCodes, Nothing, StringPool.ReadString(102603), BoundArgs2, Nothing, Nothing, SingletonHolder136.Flags))
+					Dim LOBBound2 As Short = CShort(CompilerServices.NewLateBinding.LateGet(LOBCodes, Nothing, StringPool.ReadString(102603), BoundArgs2, Nothing, Nothing, Nothing))
 					If LOBBound1 = CodeConstants.ReadInt32(3028) And LOBBound2 = CodeConstants.ReadInt32(3032) Then
 						' This same test appears before every rejection. When it is true the
 						' caller gets a string or VariantType value; otherwise it gets an
 						' ADXExcelError, so a new rejection path needs both branches.
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = CType(CodeConstants.ReadInt32(3036), VariantType)
 							GoTo ErrorExit
 						End If
 						CorrTemp = CType(CodeConstants.ReadInt32(3040), ADXExcelError)
 						GoTo ErrorExit
 					ElseIf LOBBound1 > CodeConstants.ReadInt32(3044) And LOBBound2 > CodeConstants.ReadInt32(3048) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -61,29 +60,29 @@ Partial Public Class XLLModule
 						' LOBMap is re-created at the accepted length, replacing the
 						' placeholder from the start, and CorrLOBSize records the count that
 						' later sizes Corr and bounds both fill loops.
-						LOBMap = ShortArrayFactory.Create(LOBBound2 - CodeConstants.ReadInt32(3064) + CodeConstants.ReadInt32(3068))
+						LOBMap = New Short(LOBBound2 - CodeConstants.ReadInt32(3064) + CodeConstants.ReadInt32(3068)) {}
 						CorrLOBSize = LOBBound2
 						For LOB1 = CShort(CodeConstants.ReadInt32(3072)) To LOBBound2 Step CShort(CodeConstants.ReadInt32(3184))
-							Dim KindArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3076))
+							Dim KindArgs As Object() = New Object(CodeConstants.ReadInt32(3076)) {}
 							KindArgs(CodeConstants.ReadInt32(3080)) = CodeConstants.ReadInt32(3084)
 							KindArgs(CodeConstants.ReadInt32(3088)) = LOB1 - CodeConstants.ReadInt32(3092)
 							' Only elements whose runtime type is Double pass this test. Text,
 							' blanks and other types all take the Else branch and end the
 							' call.
-							If TypeOf SingletonHolder108.Invoke(LOBCodes, KindArgs, StringArrayCache.CachedNames) Is Double Then
-								Dim ValueArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3100))
+							If TypeOf CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, KindArgs, Nothing) Is Double Then
+								Dim ValueArgs As Object() = New Object(CodeConstants.ReadInt32(3100)) {}
 								ValueArgs(CodeConstants.ReadInt32(3104)) = CodeConstants.ReadInt32(3108)
 								ValueArgs(CodeConstants.ReadInt32(3112)) = LOB1 - CodeConstants.ReadInt32(3116)
-								LOBMap(LOB1 - CodeConstants.ReadInt32(3096)) = SharedHolder04.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(SingletonHolder108.Invoke(LOBCodes, ValueArgs, StringArrayCache.CachedNames))))
+								LOBMap(LOB1 - CodeConstants.ReadInt32(3096)) = CShort(CInt(CDbl(CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, ValueArgs, Nothing))))
 								Dim MappedLOB As Short = LOBMap(LOB1 - CodeConstants.ReadInt32(3120))
-								Dim CheckArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3124))
+								Dim CheckArgs As Object() = New Object(CodeConstants.ReadInt32(3124)) {}
 								CheckArgs(CodeConstants.ReadInt32(3128)) = CodeConstants.ReadInt32(3132)
 								CheckArgs(CodeConstants.ReadInt32(3136)) = LOB1 - CodeConstants.ReadInt32(3140)
 								' The element is converted a second time by a different route.
 								' If that result differs from the mapped value, the entry is
 								' rejected before any range check runs.
-								If MappedLOB <> DefaultHolder29.Invoke(SingletonHolder108.Invoke(LOBCodes, CheckArgs, StringArrayCache.CachedNames)) Then
-									If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+								If MappedLOB <> CShort(CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, CheckArgs, Nothing)) Then
+									If Not ThisAddIn.IsAppLinked Then
 										CorrTemp = StringPool.ReadString(102588)
 										GoTo ErrorExit
 									End If
@@ -93,7 +92,7 @@ Partial Public Class XLLModule
 								' The range check runs on the value before rebasing.
 								' Out-of-range codes are rejected rather than clamped.
 								If LOBMap(LOB1 - CodeConstants.ReadInt32(3148)) < CodeConstants.ReadInt32(3152) Or LOBMap(LOB1 - CodeConstants.ReadInt32(3156)) > CodeConstants.ReadInt32(3160) Then
-									If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+									If Not ThisAddIn.IsAppLinked Then
 										CorrTemp = StringPool.ReadString(102588)
 										GoTo ErrorExit
 									End If
@@ -106,7 +105,7 @@ Partial Public Class XLLModule
 								' shift the accepted range.
 								LOBMap(LOB1 - CodeConstants.ReadInt32(3168)) = CShort(LOBMap(LOB1 - CodeConstants.ReadInt32(3172)) - CodeConstants.ReadInt32(3176))
 							Else
-								If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+								If Not ThisAddIn.IsAppLinked Then
 									CorrTemp = StringPool.ReadString(102588)
 									GoTo ErrorExit
 								End If
@@ -117,23 +116,23 @@ Partial Public Class XLLModule
 					ElseIf LOBBound1 > CodeConstants.ReadInt32(3188) And LOBBound2 = CodeConstants.ReadInt32(3192) Then
 						' This branch mirrors the one above with the two element indices
 						' swapped, so any change to the checks must be made in both loops.
-						LOBMap = ShortArrayFactory.Create(LOBBound1 - CodeConstants.ReadInt32(3196) + CodeConstants.ReadInt32(3200))
+						LOBMap = New Short(LOBBound1 - CodeConstants.ReadInt32(3196) + CodeConstants.ReadInt32(3200)) {}
 						CorrLOBSize = LOBBound1
 						For LOB1 = CShort(CodeConstants.ReadInt32(3204)) To LOBBound1 Step CShort(CodeConstants.ReadInt32(3316))
-							Dim KindArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3208))
+							Dim KindArgs As Object() = New Object(CodeConstants.ReadInt32(3208)) {}
 							KindArgs(CodeConstants.ReadInt32(3212)) = LOB1 - CodeConstants.ReadInt32(3216)
 							KindArgs(CodeConstants.ReadInt32(3220)) = CodeConstants.ReadInt32(3224)
-							If TypeOf SingletonHolder108.Invoke(LOBCodes, KindArgs, StringArrayCache.CachedNames) Is Double Then
-								Dim ValueArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3232))
+							If TypeOf CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, KindArgs, Nothing) Is Double Then
+								Dim ValueArgs As Object() = New Object(CodeConstants.ReadInt32(3232)) {}
 								ValueArgs(CodeConstants.ReadInt32(3236)) = LOB1 - CodeConstants.ReadInt32(3240)
 								ValueArgs(CodeConstants.ReadInt32(3244)) = CodeConstants.ReadInt32(3248)
-								LOBMap(LOB1 - CodeConstants.ReadInt32(3228)) = SharedHolder04.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(SingletonHolder108.Invoke(LOBCodes, ValueArgs, StringArrayCache.CachedNames))))
+								LOBMap(LOB1 - CodeConstants.ReadInt32(3228)) = CShort(CInt(CDbl(CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, ValueArgs, Nothing))))
 								Dim MappedLOB As Short = LOBMap(LOB1 - CodeConstants.ReadInt32(3252))
-								Dim CheckArgs As Object() = ObjectArrayFactory.Create(CodeConstants.ReadInt32(3256))
+								Dim CheckArgs As Object() = New Object(CodeConstants.ReadInt32(3256)) {}
 								CheckArgs(CodeConstants.ReadInt32(3260)) = LOB1 - CodeConstants.ReadInt32(3264)
 								CheckArgs(CodeConstants.ReadInt32(3268)) = CodeConstants.ReadInt32(3272)
-								If MappedLOB <> DefaultHolder29.Invoke(SingletonHolder108.Invoke(LOBCodes, CheckArgs, StringArrayCache.CachedNames)) Then
-									If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+								If MappedLOB <> CShort(CompilerServices.NewLateBinding.LateIndexGet(LOBCodes, CheckArgs, Nothing)) Then
+									If Not ThisAddIn.IsAppLinked Then
 										CorrTemp = StringPool.ReadString(102588)
 										GoTo ErrorExit
 									End If
@@ -141,7 +140,7 @@ Partial Public Class XLLModule
 									GoTo ErrorExit
 								End If
 								If LOBMap(LOB1 - CodeConstants.ReadInt32(3280)) < CodeConstants.ReadInt32(3284) Or LOBMap(LOB1 - CodeConstants.ReadInt32(3288)) > CodeConstants.ReadInt32(3292) Then
-									If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+									If Not ThisAddIn.IsAppLinked Then
 										CorrTemp = StringPool.ReadString(102588)
 										GoTo ErrorExit
 									End If
@@ -150,7 +149,7 @@ Partial Public Class XLLModule
 								End If
 								LOBMap(LOB1 - CodeConstants.ReadInt32(3300)) = CShort(LOBMap(LOB1 - CodeConstants.ReadInt32(3304)) - CodeConstants.ReadInt32(3308))
 							Else
-								If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+								If Not ThisAddIn.IsAppLinked Then
 									CorrTemp = StringPool.ReadString(102588)
 									GoTo ErrorExit
 								End If
@@ -160,7 +159,7 @@ Partial Public Class XLLModule
 						Next LOB1
 					End If
 				ElseIf Not TypeOf LOBCodes Is Object(,) Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -176,12 +175,12 @@ Partial Public Class XLLModule
 				ElseIf CorrDataCode Is Nothing Then
 					CorrDataCodeTemp = CodeConstants.ReadInt32(3328)
 				ElseIf TypeOf CorrDataCode Is Double Then
-					CorrDataCodeTemp = DefaultHolder063.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(CorrDataCode)))
+					CorrDataCodeTemp = CShort(CInt(CDbl(CorrDataCode)))
 					' The number is converted twice by different routes, and any mismatch
 					' rejects the argument. The range check below therefore only ever sees a
 					' value that both conversions agree on.
-					If CorrDataCodeTemp <> SharedHolder1162.Invoke(CorrDataCode) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If CorrDataCodeTemp <> CDbl(CorrDataCode) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -191,7 +190,7 @@ Partial Public Class XLLModule
 					' The accepted range here must match the table dimension that
 					' CorrDataCodeTemp indexes after rebasing.
 					If CorrDataCodeTemp < CodeConstants.ReadInt32(3336) Or CorrDataCodeTemp > CodeConstants.ReadInt32(3340) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -199,7 +198,7 @@ Partial Public Class XLLModule
 						GoTo ErrorExit
 					End If
 				ElseIf Not TypeOf CorrDataCode Is Double Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -212,9 +211,9 @@ Partial Public Class XLLModule
 				ElseIf CorrTypeCode Is Nothing Then
 					CorrTypeCodeTemp = CodeConstants.ReadInt32(3356)
 				ElseIf TypeOf CorrTypeCode Is Double Then
-					CorrTypeCodeTemp = DefaultHolder063.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(CorrTypeCode)))
-					If CorrTypeCodeTemp <> SharedHolder1162.Invoke(CorrTypeCode) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					CorrTypeCodeTemp = CShort(CInt(CDbl(CorrTypeCode)))
+					If CorrTypeCodeTemp <> CDbl(CorrTypeCode) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -223,7 +222,7 @@ Partial Public Class XLLModule
 					End If
 					' This range bounds the last index passed to the factor tables.
 					If CorrTypeCodeTemp < CodeConstants.ReadInt32(3364) Or CorrTypeCodeTemp > CodeConstants.ReadInt32(3368) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -231,7 +230,7 @@ Partial Public Class XLLModule
 						GoTo ErrorExit
 					End If
 				ElseIf Not TypeOf CorrTypeCode Is Double Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -244,9 +243,9 @@ Partial Public Class XLLModule
 				ElseIf CorrWgtCode Is Nothing Then
 					CorrWgtCodeTemp = CodeConstants.ReadInt32(3384)
 				ElseIf TypeOf CorrWgtCode Is Double Then
-					CorrWgtCodeTemp = DefaultHolder063.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(CorrWgtCode)))
-					If CorrWgtCodeTemp <> SharedHolder1162.Invoke(CorrWgtCode) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					CorrWgtCodeTemp = CShort(CInt(CDbl(CorrWgtCode)))
+					If CorrWgtCodeTemp <> CDbl(CorrWgtCode) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -256,7 +255,7 @@ Partial Public Class XLLModule
 					' Only equality with one constant is tested later on, so any other
 					' in-range weight code selects the weighted table.
 					If CorrWgtCodeTemp < CodeConstants.ReadInt32(3392) Or CorrWgtCodeTemp > CodeConstants.ReadInt32(3396) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -264,7 +263,7 @@ Partial Public Class XLLModule
 						GoTo ErrorExit
 					End If
 				ElseIf Not TypeOf CorrWgtCode Is Double Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -277,9 +276,9 @@ Partial Public Class XLLModule
 				ElseIf CorrValueCode Is Nothing Then
 					CorrValueCodeTemp = CodeConstants.ReadInt32(3412)
 				ElseIf TypeOf CorrValueCode Is Double Then
-					CorrValueCodeTemp = DefaultHolder063.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(CorrValueCode)))
-					If CorrValueCodeTemp <> SharedHolder1162.Invoke(CorrValueCode) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					CorrValueCodeTemp = CShort(CInt(CDbl(CorrValueCode)))
+					If CorrValueCodeTemp <> CDbl(CorrValueCode) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -289,7 +288,7 @@ Partial Public Class XLLModule
 					' The accepted range must agree with the Case labels of the outer Select
 					' after the offset is subtracted.
 					If CorrValueCodeTemp < CodeConstants.ReadInt32(3420) Or CorrValueCodeTemp > CodeConstants.ReadInt32(3424) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -297,7 +296,7 @@ Partial Public Class XLLModule
 						GoTo ErrorExit
 					End If
 				ElseIf Not TypeOf CorrValueCode Is Double Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -310,9 +309,9 @@ Partial Public Class XLLModule
 				ElseIf CorrCode Is Nothing Then
 					CorrTypeTemp = CodeConstants.ReadInt32(3440)
 				ElseIf TypeOf CorrCode Is Double Then
-					CorrTypeTemp = DefaultHolder063.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(CorrCode)))
-					If CorrTypeTemp <> SharedHolder1162.Invoke(CorrCode) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					CorrTypeTemp = CShort(CInt(CDbl(CorrCode)))
+					If CorrTypeTemp <> CDbl(CorrCode) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -322,7 +321,7 @@ Partial Public Class XLLModule
 					' The accepted range must agree with the Case labels of the inner Select
 					' after the offset is subtracted.
 					If CorrTypeTemp < CodeConstants.ReadInt32(3448) Or CorrTypeTemp > CodeConstants.ReadInt32(3452) Then
-						If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+						If Not ThisAddIn.IsAppLinked Then
 							CorrTemp = StringPool.ReadString(102588)
 							GoTo ErrorExit
 						End If
@@ -330,7 +329,7 @@ Partial Public Class XLLModule
 						GoTo ErrorExit
 					End If
 				ElseIf Not TypeOf CorrCode Is Double Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102588)
 						GoTo ErrorExit
 					End If
@@ -339,20 +338,20 @@ Partial Public Class XLLModule
 				End If
 				' Corr is sized from CorrLOBSize before the CorrelationActive test, so both
 				' branches below write into the same array.
-				Corr = SingletonHolder103.Invoke(CorrLOBSize - CodeConstants.ReadInt32(3464) + CodeConstants.ReadInt32(3468), CorrLOBSize - CodeConstants.ReadInt32(3472) + CodeConstants.ReadInt32(3476))
+				Corr = New Object(CorrLOBSize - CodeConstants.ReadInt32(3464) + CodeConstants.ReadInt32(3468), CorrLOBSize - CodeConstants.ReadInt32(3472) + CodeConstants.ReadInt32(3476)) {}
 				' When CorrelationActive is False, the message mode returns a string in place
 				' of a matrix. Otherwise every cell is set to one constant, and LOBMap and all
 				' method codes are ignored.
 				If CorrelationActive = False Then
-					If SingletonHolder128.Invoke(DefaultHolder072.Invoke()) Then
+					If Not ThisAddIn.IsAppLinked Then
 						CorrTemp = StringPool.ReadString(102477)
 					Else
-						' In this branch the loop variables are passed to the writer as they
-						' stand, while the active branch subtracts offsets from them; the two
-						' pairs of loop bounds differ to match.
+						' In this branch the loop variables index Corr as they stand, while
+						' the active branch subtracts offsets from them; the two pairs of loop
+						' bounds differ to match.
 						For LOB1 = CShort(CodeConstants.ReadInt32(3484)) To CShort(CorrLOBSize - CodeConstants.ReadInt32(3480)) Step CShort(CodeConstants.ReadInt32(3504))
 							For LOB2 = CShort(CodeConstants.ReadInt32(3492)) To CShort(CorrLOBSize - CodeConstants.ReadInt32(3488)) Step CShort(CodeConstants.ReadInt32(3500))
-								SingletonHolder121.Invoke(Corr, LOB1, LOB2, CObj(CodeConstants.ReadInt32(3496)))
+								Corr(LOB1, LOB2) = CodeConstants.ReadInt32(3496)
 							Next LOB2
 						Next LOB1
 						CorrTemp = Corr
@@ -367,7 +366,7 @@ Partial Public Class XLLModule
 							' other cell is looked up in a factor table, so repeated codes in
 							' the input also reach this test.
 							If (LOBMap(LOB1 - CodeConstants.ReadInt32(3516)) = LOBMap(LOB2 - CodeConstants.ReadInt32(3520))) And (If(LOB1 = LOB2, 1, 0) = CodeConstants.ReadInt32(3524)) Then
-								SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3528), LOB2 - CodeConstants.ReadInt32(3532), CObj(CodeConstants.ReadInt32(3536)))
+								Corr(LOB1 - CodeConstants.ReadInt32(3528), LOB2 - CodeConstants.ReadInt32(3532)) = CodeConstants.ReadInt32(3536)
 							Else
 								' The outer Select picks the table family from
 								' CorrValueCodeTemp, the inner one from CorrTypeTemp, and
@@ -385,52 +384,52 @@ Partial Public Class XLLModule
 													' code, the two rebased entries of LOBMap and the
 													' rebased type code. Each of these depends on the
 													' earlier range checks to stay inside the table.
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3552), LOB2 - CodeConstants.ReadInt32(3556), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3560), LOBMap(LOB1 - CodeConstants.ReadInt32(3564)), LOBMap(LOB2 - CodeConstants.ReadInt32(3568)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3572))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3552), LOB2 - CodeConstants.ReadInt32(3556)) = CorrAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3560), LOBMap(LOB1 - CodeConstants.ReadInt32(3564)), LOBMap(LOB2 - CodeConstants.ReadInt32(3568)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3572))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3576), LOB2 - CodeConstants.ReadInt32(3580), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrWtdAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3584), LOBMap(LOB1 - CodeConstants.ReadInt32(3588)), LOBMap(LOB2 - CodeConstants.ReadInt32(3592)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3596))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3576), LOB2 - CodeConstants.ReadInt32(3580)) = CorrWtdAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3584), LOBMap(LOB1 - CodeConstants.ReadInt32(3588)), LOBMap(LOB2 - CodeConstants.ReadInt32(3592)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3596))
 												End If
 											Case 1
 												If CorrWgtCodeTemp = CodeConstants.ReadInt32(3600) Then
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3604), LOB2 - CodeConstants.ReadInt32(3608), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3612), LOBMap(LOB1 - CodeConstants.ReadInt32(3616)), LOBMap(LOB2 - CodeConstants.ReadInt32(3620)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3624))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3604), LOB2 - CodeConstants.ReadInt32(3608)) = CorrStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3612), LOBMap(LOB1 - CodeConstants.ReadInt32(3616)), LOBMap(LOB2 - CodeConstants.ReadInt32(3620)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3624))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3628), LOB2 - CodeConstants.ReadInt32(3632), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrWtdStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3636), LOBMap(LOB1 - CodeConstants.ReadInt32(3640)), LOBMap(LOB2 - CodeConstants.ReadInt32(3644)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3648))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3628), LOB2 - CodeConstants.ReadInt32(3632)) = CorrWtdStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3636), LOBMap(LOB1 - CodeConstants.ReadInt32(3640)), LOBMap(LOB2 - CodeConstants.ReadInt32(3644)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3648))
 												End If
 											Case 2
-												SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3652), LOB2 - CodeConstants.ReadInt32(3656), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrCntFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3660), LOBMap(LOB1 - CodeConstants.ReadInt32(3664)), LOBMap(LOB2 - CodeConstants.ReadInt32(3668)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3672))))
+												Corr(LOB1 - CodeConstants.ReadInt32(3652), LOB2 - CodeConstants.ReadInt32(3656)) = CorrCntFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3660), LOBMap(LOB1 - CodeConstants.ReadInt32(3664)), LOBMap(LOB2 - CodeConstants.ReadInt32(3668)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3672))
 										End Select
 									Case 1
 										Select Case CorrTypeTemp - CodeConstants.ReadInt32(3676)
 											Case 0
 												If CorrWgtCodeTemp = CodeConstants.ReadInt32(3680) Then
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3684), LOB2 - CodeConstants.ReadInt32(3688), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFLmtAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3692), LOBMap(LOB1 - CodeConstants.ReadInt32(3696)), LOBMap(LOB2 - CodeConstants.ReadInt32(3700)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3704))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3684), LOB2 - CodeConstants.ReadInt32(3688)) = CorrDoFLmtAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3692), LOBMap(LOB1 - CodeConstants.ReadInt32(3696)), LOBMap(LOB2 - CodeConstants.ReadInt32(3700)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3704))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3708), LOB2 - CodeConstants.ReadInt32(3712), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFLmtWtdAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3716), LOBMap(LOB1 - CodeConstants.ReadInt32(3720)), LOBMap(LOB2 - CodeConstants.ReadInt32(3724)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3728))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3708), LOB2 - CodeConstants.ReadInt32(3712)) = CorrDoFLmtWtdAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3716), LOBMap(LOB1 - CodeConstants.ReadInt32(3720)), LOBMap(LOB2 - CodeConstants.ReadInt32(3724)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3728))
 												End If
 											Case 1
 												If CorrWgtCodeTemp = CodeConstants.ReadInt32(3732) Then
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3736), LOB2 - CodeConstants.ReadInt32(3740), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFLmtStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3744), LOBMap(LOB1 - CodeConstants.ReadInt32(3748)), LOBMap(LOB2 - CodeConstants.ReadInt32(3752)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3756))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3736), LOB2 - CodeConstants.ReadInt32(3740)) = CorrDoFLmtStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3744), LOBMap(LOB1 - CodeConstants.ReadInt32(3748)), LOBMap(LOB2 - CodeConstants.ReadInt32(3752)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3756))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3760), LOB2 - CodeConstants.ReadInt32(3764), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFLmtWtdStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3768), LOBMap(LOB1 - CodeConstants.ReadInt32(3772)), LOBMap(LOB2 - CodeConstants.ReadInt32(3776)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3780))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3760), LOB2 - CodeConstants.ReadInt32(3764)) = CorrDoFLmtWtdStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3768), LOBMap(LOB1 - CodeConstants.ReadInt32(3772)), LOBMap(LOB2 - CodeConstants.ReadInt32(3776)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3780))
 												End If
 											Case 2
-												SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3784), LOB2 - CodeConstants.ReadInt32(3788), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFLmtCntFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3792), LOBMap(LOB1 - CodeConstants.ReadInt32(3796)), LOBMap(LOB2 - CodeConstants.ReadInt32(3800)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3804))))
+												Corr(LOB1 - CodeConstants.ReadInt32(3784), LOB2 - CodeConstants.ReadInt32(3788)) = CorrDoFLmtCntFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3792), LOBMap(LOB1 - CodeConstants.ReadInt32(3796)), LOBMap(LOB2 - CodeConstants.ReadInt32(3800)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3804))
 										End Select
 									Case 2
 										Select Case CorrTypeTemp - CodeConstants.ReadInt32(3808)
 											Case 0
 												If CorrWgtCodeTemp = CodeConstants.ReadInt32(3812) Then
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3816), LOB2 - CodeConstants.ReadInt32(3820), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3824), LOBMap(LOB1 - CodeConstants.ReadInt32(3828)), LOBMap(LOB2 - CodeConstants.ReadInt32(3832)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3836))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3816), LOB2 - CodeConstants.ReadInt32(3820)) = CorrDoFAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3824), LOBMap(LOB1 - CodeConstants.ReadInt32(3828)), LOBMap(LOB2 - CodeConstants.ReadInt32(3832)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3836))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3840), LOB2 - CodeConstants.ReadInt32(3844), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFWtdAvgFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3848), LOBMap(LOB1 - CodeConstants.ReadInt32(3852)), LOBMap(LOB2 - CodeConstants.ReadInt32(3856)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3860))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3840), LOB2 - CodeConstants.ReadInt32(3844)) = CorrDoFWtdAvgFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3848), LOBMap(LOB1 - CodeConstants.ReadInt32(3852)), LOBMap(LOB2 - CodeConstants.ReadInt32(3856)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3860))
 												End If
 											Case 1
 												If CorrWgtCodeTemp = CodeConstants.ReadInt32(3864) Then
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3868), LOB2 - CodeConstants.ReadInt32(3872), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3876), LOBMap(LOB1 - CodeConstants.ReadInt32(3880)), LOBMap(LOB2 - CodeConstants.ReadInt32(3884)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3888))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3868), LOB2 - CodeConstants.ReadInt32(3872)) = CorrDoFStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3876), LOBMap(LOB1 - CodeConstants.ReadInt32(3880)), LOBMap(LOB2 - CodeConstants.ReadInt32(3884)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3888))
 												Else
-													SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3892), LOB2 - CodeConstants.ReadInt32(3896), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrDoFWtdStdDevFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3900), LOBMap(LOB1 - CodeConstants.ReadInt32(3904)), LOBMap(LOB2 - CodeConstants.ReadInt32(3908)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3912))))
+													Corr(LOB1 - CodeConstants.ReadInt32(3892), LOB2 - CodeConstants.ReadInt32(3896)) = CorrDoFWtdStdDevFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3900), LOBMap(LOB1 - CodeConstants.ReadInt32(3904)), LOBMap(LOB2 - CodeConstants.ReadInt32(3908)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3912))
 												End If
 											Case 2
-												SingletonHolder121.Invoke(Corr, LOB1 - CodeConstants.ReadInt32(3916), LOB2 - CodeConstants.ReadInt32(3920), DefaultHolder42.Invoke(DefaultHolder35.Invoke(CorrCntFactors, CorrDataCodeTemp - CodeConstants.ReadInt32(3924), LOBMap(LOB1 - CodeConstants.ReadInt32(3928)), LOBMap(LOB2 - CodeConstants.ReadInt32(3932)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3936))))
+												Corr(LOB1 - CodeConstants.ReadInt32(3916), LOB2 - CodeConstants.ReadInt32(3920)) = CorrCntFactors(CorrDataCodeTemp - CodeConstants.ReadInt32(3924), LOBMap(LOB1 - CodeConstants.ReadInt32(3928)), LOBMap(LOB2 - CodeConstants.ReadInt32(3932)), CorrTypeCodeTemp - CodeConstants.ReadInt32(3936))
 										End Select
 								End Select
 							End If

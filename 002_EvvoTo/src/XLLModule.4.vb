@@ -3,7 +3,6 @@ Option Strict On
 
 Imports System.Reflection
 Imports AddinExpress.MSO
-Imports App.Singletons
 
 Partial Public Class XLLModule
     Inherits ADXXLLModule
@@ -144,14 +143,14 @@ Partial Public Class XLLModule
             Dim thisLOBCode As Short
             ' The table is built before any check, so the inactive path and the normal path return
             ' a table of the same shape.
-            Dim indFactors As Double(,) = SharedHolder1252.Invoke(CodeConstants.GetInt32(4164024), CodeConstants.GetInt32(4164028))
+            Dim indFactors As Double(,) = New Double(CodeConstants.GetInt32(4164024), CodeConstants.GetInt32(4164028)) {}
 
             ' When UnpaidActive is off, LOBCode is never read; the caller gets either a text
             ' marker or a table with every cell set to one constant.
             If Not CommonModule.UnpaidActive Then
                 ' The same test decides everywhere in this function whether a failure goes back as
                 ' text or as a spreadsheet error value.
-                If SingletonHolder128.Evaluate(DefaultHolder072.Invoke()) Then
+                If Not ThisAddIn.IsAppLinked Then
                     Return StringPool.ReadString(102477)
                 End If
 
@@ -170,7 +169,7 @@ Partial Public Class XLLModule
             ' before the Double check.
             If TypeOf LOBCode Is Missing Then
 
-                If SingletonHolder128.Evaluate(DefaultHolder072.Invoke()) Then
+                If Not ThisAddIn.IsAppLinked Then
                     Return CType(CodeConstants.GetInt32(4164064), VariantType)
                 Else
                     Return CType(CodeConstants.GetInt32(4164068), ADXExcelError)
@@ -178,13 +177,12 @@ Partial Public Class XLLModule
 
             ElseIf TypeOf LOBCode Is Double Then
 
-                thisLOBCode = SharedHolder04.Invoke(DefaultHolder062.Invoke(HolderA106.Invoke(LOBCode)))
+                thisLOBCode = CShort(CInt(CDbl(LOBCode)))
 
-                ' Rejects a code whose Short form differs from the value SharedHolder1162 gives
-                ' for the same argument, so only codes that survive the conversion unchanged go
-                ' on.
-                If thisLOBCode <> SharedHolder1162.Invoke(LOBCode) Then
-                    If SingletonHolder128.Evaluate(DefaultHolder072.Invoke()) Then
+                ' Rejects a code whose Short form differs from the argument's Double value, so only
+                ' codes that survive the conversion unchanged go on.
+                If thisLOBCode <> CDbl(LOBCode) Then
+                    If Not ThisAddIn.IsAppLinked Then
                         Return StringPool.ReadString(102588)
                     Else
                         Return CType(CodeConstants.GetInt32(4164072), ADXExcelError)
@@ -196,7 +194,7 @@ Partial Public Class XLLModule
                 ' sides are always evaluated because Or does not short-circuit.
                 If thisLOBCode < CodeConstants.GetInt32(4164076) Or thisLOBCode > CodeConstants.GetInt32(4164080) Then
 
-                    If SingletonHolder128.Evaluate(DefaultHolder072.Invoke()) Then
+                    If Not ThisAddIn.IsAppLinked Then
                         Return StringPool.ReadString(102588)
                     Else
                         Return CType(CodeConstants.GetInt32(4164084), ADXExcelError)
@@ -204,7 +202,7 @@ Partial Public Class XLLModule
 
                 End If
             ElseIf Not TypeOf LOBCode Is Double Then
-                If SingletonHolder128.Evaluate(DefaultHolder072.Invoke()) Then
+                If Not ThisAddIn.IsAppLinked Then
                     Return StringPool.ReadString(102588)
                 Else
                     Return CType(CodeConstants.GetInt32(4164088), ADXExcelError)

@@ -1,4 +1,3 @@
-Imports App.Singletons
 
 Partial Public Class XLLModule
     Inherits AddinExpress.MSO.ADXXLLModule

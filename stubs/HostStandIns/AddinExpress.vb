@@ -25,12 +25,8 @@ Namespace AddinExpress.MSO
             Return Nothing
         End Function
 
-        Public Overridable Sub UninstallControls()
-            UninstallHostControls()
-        End Sub
-
         ''' <summary>The host's removal of the module's controls; the stand-in host shows none.</summary>
-        Public Sub UninstallHostControls()
+        Public Overridable Sub UninstallControls()
         End Sub
 
         Public Shared Sub ADXRegister(t As Type)
