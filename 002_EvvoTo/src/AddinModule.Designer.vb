@@ -1,6 +1,5 @@
 Imports AddinExpress.MSO
 Imports System.Runtime.InteropServices
-Imports ADNAT = AddinExpress.MSO
 
 Partial Public Class AddinModule
     Inherits ADXAddinModule
@@ -8,7 +7,7 @@ Partial Public Class AddinModule
 #Region "ribbon control handlers"
 
 #Region "Ribbon Buttons"
-    Private Sub CorrelationButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean) Handles CorrelationButton.OnClick
+    Private Sub CorrelationButton_OnClick(sender As Object, control As IRibbonControl, pressed As Boolean) Handles CorrelationButton.OnClick
         If (CorrelationActive = True) Then
             OpenFunctionWizard("Correlation")
         Else
@@ -21,7 +20,7 @@ Partial Public Class AddinModule
 
 #Region "Ribbon Menus"
 #Region "Abbreviated Functions Menu"
-    Private Sub AbbrFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles AbbrFunctionList.OnAction
+    Private Sub AbbrFunctionList_OnAction(sender As Object, Control As IRibbonControl, selectedId As String, selectedIndex As Integer) Handles AbbrFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("BW")
@@ -78,7 +77,7 @@ Partial Public Class AddinModule
     End Sub
 #End Region
 #Region "Full Function Names Menu"
-    Private Sub NameFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles NameFunctionList.OnAction
+    Private Sub NameFunctionList_OnAction(sender As Object, Control As IRibbonControl, selectedId As String, selectedIndex As Integer) Handles NameFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("BARNWENZEL")
@@ -136,7 +135,7 @@ Partial Public Class AddinModule
 #End Region
 
 #Region "Function Codes Menu"
-    Private Sub CodeFunctionList_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles CodeFunctionList.OnAction
+    Private Sub CodeFunctionList_OnAction(sender As Object, Control As IRibbonControl, selectedId As String, selectedIndex As Integer) Handles CodeFunctionList.OnAction
         Select Case selectedIndex
             Case 0
                 OpenFunctionWizard("10000")
@@ -193,7 +192,7 @@ Partial Public Class AddinModule
         End Select
     End Sub
 
-    Private Sub IndAvgButton_OnClick(sender As Object, control As ADNAT.IRibbonControl, pressed As Boolean) Handles IndAvgButton.OnClick
+    Private Sub IndAvgButton_OnClick(sender As Object, control As IRibbonControl, pressed As Boolean) Handles IndAvgButton.OnClick
         If (isLicensed = True) Then
             OpenFunctionWizard("INDAVG")
         Else
@@ -203,7 +202,7 @@ Partial Public Class AddinModule
 #End Region
 
 #Region "Help Menu"
-    Private Sub HelpFunctions_OnAction(sender As Object, Control As ADNAT.IRibbonControl, selectedId As String, selectedIndex As Integer) Handles HelpFunctions.OnAction
+    Private Sub HelpFunctions_OnAction(sender As Object, Control As IRibbonControl, selectedId As String, selectedIndex As Integer) Handles HelpFunctions.OnAction
         Select Case selectedIndex
             Case 0
                 Dim helpFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.pdf")
@@ -215,19 +214,19 @@ Partial Public Class AddinModule
                     Dim guideFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.pdf")
                     Dim guideProcess As New Process()
                     guideProcess.StartInfo = New ProcessStartInfo(guideFile)
-                    Dim started As Boolean = guideProcess.Start()
+                    guideProcess.Start()
                 Else
                     ShowInactiveBox("Help")
                 End If
 
             Case 2
-                VerForm.ShowDialog()
+                AboutCVBForm.ShowDialog()
 
             Case 3
-                aboutBox.ShowDialog()
+                LicenseAgreementForm.ShowDialog()
 
             Case 4
-                LicenseForm.ShowDialog()
+                AuthenticationForm.ShowDialog()
         End Select
     End Sub
 #End Region
@@ -239,29 +238,29 @@ Partial Public Class AddinModule
     Private Sub ShowInactiveBox(mText As String)
         Dim mTitle As String = mText & " Function Inactive"
         Dim mMsg As String = mText & " function is inactive, pending forthcoming prepublication reviews"
-        Dim result = MessageBox.Show(mMsg, mTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(mMsg, mTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
     Private Sub OpenFunctionWizard(mText As String)
 
         Dim rng As Excel.Range = Nothing
-        Dim ebs As Excel.Dialogs = Nothing
-        Dim eds As Excel.Dialog = Nothing
+        Dim dialogs As Excel.Dialogs = Nothing
+        Dim wizard As Excel.Dialog = Nothing
         Dim lastActivationResult As Boolean = True
 
         Try
             If TypeOf ExcelApp.Selection Is Excel.Range Then
                 rng = CType(ExcelApp.Selection, Excel.Range)
-                ebs = ExcelApp.Dialogs
-                eds = CType(ebs.Item(Excel.XlBuiltInDialog.xlDialogFunctionWizard), Excel.Dialog)
+                dialogs = ExcelApp.Dialogs
+                wizard = CType(dialogs.Item(Excel.XlBuiltInDialog.xlDialogFunctionWizard), Excel.Dialog)
 
                 CommonModule.RibbonFunctionOpen = True
                 rng.Formula = "=" & mText & "()"
                 CommonModule.RibbonFunctionOpen = False
 
-                lastActivationResult = eds.Show()
+                lastActivationResult = wizard.Show()
             Else
-                Dim result = MessageBox.Show("Selection() is not a range. " & mText & " Function Wizard")
+                MessageBox.Show("Selection() is not a range. " & mText & " Function Wizard")
             End If
         Finally
             CommonModule.RibbonFunctionOpen = False
@@ -271,11 +270,11 @@ Partial Public Class AddinModule
             If (rng IsNot Nothing) Then
                 rng = Nothing
             End If
-            If (eds IsNot Nothing) Then
-                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(eds)
+            If (wizard IsNot Nothing) Then
+                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(wizard)
             End If
-            If (ebs IsNot Nothing) Then
-                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(ebs)
+            If (dialogs IsNot Nothing) Then
+                System.Runtime.InteropServices.Marshal.FinalReleaseComObject(dialogs)
             End If
         End Try
 

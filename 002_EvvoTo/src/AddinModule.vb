@@ -235,9 +235,9 @@ Partial Public Class AddinModule
     End Sub
 
     ' The Help gallery's About CVB, License Agreement and Authentication items.
-    Private ReadOnly VerForm As New frmAboutCVB
-    Private ReadOnly aboutBox As New frmLicense
-    Private ReadOnly LicenseForm As New frmManager
+    Private ReadOnly AboutCVBForm As New frmAboutCVB
+    Private ReadOnly LicenseAgreementForm As New frmLicense
+    Private ReadOnly AuthenticationForm As New frmManager
 
     ''' <summary>
     ''' Checks the licence when the host loads the add-in, in the order CVBIsLicensed's comment
