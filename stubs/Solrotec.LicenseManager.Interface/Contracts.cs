@@ -1,6 +1,6 @@
 // Stand-in for Solrotec.LicenseManager.Interface, the licence service's contract library, which
 // can't be had: the data contracts, the XML helper, this machine's id and its match, and the
-// WCF service contract that the licence client calls. Written from its callers in 001_LicenseManager.
+// WCF service contract that the licence client calls. Written from its callers in LicenseManager.
 using System;
 using System.IO;
 using System.Runtime.Serialization;
